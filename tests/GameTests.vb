@@ -28,6 +28,10 @@ Module Game
         Press("OnKeyUp", Keys.Left)
     End Sub
 
+    Function RedBlocks() As PictureBox()
+        Return {Field.PictureBox1, Field.PictureBox2, Field.PictureBox3, Field.PictureBox4, Field.PictureBox5, Field.PictureBox6, Field.PictureBox12}
+    End Function
+
     Sub Tick()
         Field.Timer1.GetType().GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Field.Timer1, {EventArgs.Empty})
     End Sub
@@ -68,7 +72,7 @@ Public Class GameTests
     Sub RedBlocksFallAndComeBackAboveTheTop()
         NewRound()
         Dim f = Field
-        Dim reds = {f.PictureBox1, f.PictureBox2, f.PictureBox3, f.PictureBox4, f.PictureBox5, f.PictureBox6, f.PictureBox12}
+        Dim reds = RedBlocks()
         Dim tops = reds.Select(Function(b) b.Top + 10).ToArray()
         Tick()
         Assert.Equal(tops, reds.Select(Function(b) b.Top).ToArray())
@@ -82,7 +86,7 @@ Public Class GameTests
     Sub EachRedBlockComesBackInItsOwnColumn()
         NewRound()
         Dim f = Field
-        Dim reds = {f.PictureBox1, f.PictureBox2, f.PictureBox3, f.PictureBox4, f.PictureBox5, f.PictureBox6, f.PictureBox12}
+        Dim reds = RedBlocks()
         For i = 1 To 200
             f.MakePbx1()
             f.MakePbx2()
